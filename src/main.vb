@@ -10,17 +10,16 @@ Public Class main
 
     Private Sub btnapply_Click(sender As Object, e As EventArgs) Handles btnapply.Click
         setthevalue()
-        ' The text is converted to a number for this comparison, so an empty or non-numeric entry
-        ' throws here.
-        If txtmax.Text < 2 Then
+        ' Val reads the number the text holds, so an empty or non-numeric entry counts as 0.
+        If Val(txtmax.Text) < 2 Then
             MsgBox("Must choose a value larger than 1 for Max Downloads")
         End If
         ' Rows must be 1 to 5; a value outside that range resets the box to 2, its designer
         ' default.
-        If txttabs.Text > 5 Then
+        If Val(txttabs.Text) > 5 Then
             txttabs.Text = "2"
             MsgBox("No More than 5 rows are allowed on the New Tab Page")
-        ElseIf txttabs.Text < 1 Then
+        ElseIf Val(txttabs.Text) < 1 Then
             txttabs.Text = "2"
             MsgBox("You must select at least 1 row for the New Tab Page")
         End If

@@ -105,9 +105,8 @@ Module menuchecks
         If small_icons Is Nothing Then
             main.chk7.Checked = False
         Else
-            ' Registry value names ignore case, so "smallicons" reads the same value as
-            ' "SmallIcons".
-            currentsmall_icons = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Internet Explorer\CommandBar", "smallicons", "")
+            ' Read under the name setthevalue writes, as value names can keep their case.
+            currentsmall_icons = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Internet Explorer\CommandBar", "SmallIcons", "")
             If currentsmall_icons = "1" Then
                 'enable checkbox
                 main.chk7.Checked = True
