@@ -510,10 +510,8 @@ Public Class homepagecreator
         ' Reached even when writing the page failed. The read also runs when chkchange is
         ' unchecked.
         Dim start As Object
-        ' OpenSubKey returns Nothing when the key does not exist, so GetValue then throws. That
-        ' exception is outside the local Try and surfaces as checkurl's "Error with Web
-        ' Addresses".
-        start = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Internet Explorer\Main", True).GetValue("Start Page")
+        ' OpenSubKey returns Nothing when the key does not exist; ?. then yields Nothing too.
+        start = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Internet Explorer\Main", True)?.GetValue("Start Page")
 
         ' Registry.SetValue creates the value if it is absent and overwrites it otherwise. The new
         ' home page is the local file path.
