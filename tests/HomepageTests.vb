@@ -1,7 +1,3 @@
-Imports System.IO
-Imports System.Text.RegularExpressions
-Imports IE9Tweakerv1_0.My
-
 Public Class HomepageTests
     Private Const Page As String = "C:\Windows\IE9Homepage\IE9Homepage.htm"
     Private Const IEMain As String = "HKEY_CURRENT_USER\Software\Microsoft\Internet Explorer\Main"

@@ -1,5 +1,3 @@
-Imports IE9Tweakerv1_0.My
-
 Public Class MainTests
     Private Const IE As String = "HKEY_CURRENT_USER\Software\Microsoft\Internet Explorer"
     Private Const Policy As String = "HKEY_CURRENT_USER\Software\Policies\Microsoft\Internet Explorer\Main"

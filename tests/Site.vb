@@ -1,6 +1,3 @@
-Imports System.Net
-Imports System.Threading
-
 ''' <summary>
 ''' A web site on 127.0.0.1 at a free port. With an icon it answers /favicon.ico with a PNG image;
 ''' every other request gets 404.
