@@ -8,13 +8,6 @@ Public Class HomepageTests
         Directory.SetCurrentDirectory(folder)
     End Sub
 
-    ''' <summary>A new homepage window, opened by the main window's button.</summary>
-    Private Shared Function OpenHomepage() As IE9Tweakerv1_0.homepagecreator
-        MyProject.Forms.homepagecreator = Nothing
-        MainTests.ShowMain().btnfavs.PerformClick()
-        Return MyProject.Forms.homepagecreator
-    End Function
-
     Private Shared Function Box(window As Form, name As String) As TextBox
         Return CType(window.Controls(name), TextBox)
     End Function
@@ -39,7 +32,7 @@ Public Class HomepageTests
     <Fact>
     Sub SlotsOpenInOrderAndEmptyingANameClosesTheRest()
         Ui.Run(Sub()
-                   Dim window = OpenHomepage()
+                   Dim window = MainTests.OpenHomepage()
                    Assert.False(window.txt1.Enabled)
                    window.txt1b.Text = "One"
                    Assert.True(window.txt1.Enabled)
@@ -60,7 +53,7 @@ Public Class HomepageTests
         Using withIcon As New Site(True), withoutIcon As New Site(False)
             Ui.Run(Sub()
                        NewProfile()
-                       Dim window = OpenHomepage()
+                       Dim window = MainTests.OpenHomepage()
                        window.txttitle.Text = "My Places"
                        Dim slots As New List(Of String) From {"Icon", withIcon.Address}
                        For i = 2 To 7
@@ -89,7 +82,7 @@ Public Class HomepageTests
             Ui.Run(Sub()
                        NewProfile()
                        Registry.SetValue(IEMain, "Start Page", "about:blank")
-                       Dim window = OpenHomepage()
+                       Dim window = MainTests.OpenHomepage()
                        Fill(window, "Icon", withIcon.Address, "Bare", "www.bare.test")
                        window.chkchange.Checked = False
                        Assert.Equal({"Make sure Bare address begins with http://"}, Messages(Sub() window.btncreate.PerformClick()))
@@ -102,7 +95,7 @@ Public Class HomepageTests
     <Fact>
     Sub ClearAllEmptiesEverySlot()
         Ui.Run(Sub()
-                   Dim window = OpenHomepage()
+                   Dim window = MainTests.OpenHomepage()
                    Fill(window, "One", "http://one", "Two", "http://two")
                    window.btnclear.PerformClick()
                    Assert.True(window.txt1b.Enabled)
@@ -113,7 +106,7 @@ Public Class HomepageTests
     <Fact>
     Sub CloseHidesTheWindowAndKeepsWhatWasTyped()
         Ui.Run(Sub()
-                   Dim window = OpenHomepage()
+                   Dim window = MainTests.OpenHomepage()
                    window.txttitle.Text = "Kept"
                    Fill(window, "One", "http://one")
                    window.btnclose.PerformClick()
@@ -129,7 +122,7 @@ Public Class HomepageTests
     <Fact>
     Sub HelpNamesThePagePath()
         Ui.Run(Sub()
-                   Dim window = OpenHomepage()
+                   Dim window = MainTests.OpenHomepage()
                    Dim click = GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                    Dim shown = Messages(Sub() click.Invoke(window.lblhelp, {EventArgs.Empty}))
                    Assert.Contains(Page, shown.Single())

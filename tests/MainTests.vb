@@ -10,6 +10,25 @@ Public Class MainTests
         Return MyProject.Forms.main
     End Function
 
+    ''' <summary>A new homepage window, opened by the main window's button.</summary>
+    Friend Shared Function OpenHomepage() As IE9Tweakerv1_0.homepagecreator
+        MyProject.Forms.homepagecreator = Nothing
+        ShowMain().btnfavs.PerformClick()
+        Return MyProject.Forms.homepagecreator
+    End Function
+
+    ''' <summary>Runs the program as it starts; once its window is up, runs whileShown.</summary>
+    Private Shared Sub RunProgram(app As MyApplication, whileShown As Action)
+        Using timer As New Windows.Forms.Timer With {.Interval = 200}
+            AddHandler timer.Tick, Sub()
+                                       timer.Stop()
+                                       whileShown()
+                                   End Sub
+            timer.Start()
+            app.Run(New String() {})
+        End Using
+    End Sub
+
     Private Shared Function Boxes(form As IE9Tweakerv1_0.main) As CheckBox()
         Return {form.chk1, form.chk2, form.chk3, form.chk5, form.chk6, form.chk7}
     End Function
@@ -20,16 +39,12 @@ Public Class MainTests
                    NewProfile()
                    Registry.SetValue(Settings, "MaxConnectionsPerServer", 7, RegistryValueKind.DWord)
                    Dim isMain As Boolean, max As String = Nothing
-                   Dim timer As New Windows.Forms.Timer With {.Interval = 200}
-                   AddHandler timer.Tick, Sub()
-                                              timer.Stop()
-                                              Dim shown As Form = MyProject.Application.OpenForms.Cast(Of Form).Single()
-                                              isMain = shown Is MyProject.Forms.main
-                                              max = MyProject.Forms.main.txtmax.Text
-                                              shown.Close()
-                                          End Sub
-                   timer.Start()
-                   MyProject.Application.Run(New String() {})
+                   RunProgram(MyProject.Application, Sub()
+                                                         Dim shown As Form = MyProject.Application.OpenForms.Cast(Of Form).Single()
+                                                         isMain = shown Is MyProject.Forms.main
+                                                         max = MyProject.Forms.main.txtmax.Text
+                                                         shown.Close()
+                                                     End Sub)
                    Assert.True(isMain)
                    Assert.Equal("7", max)
                End Sub)
@@ -100,9 +115,7 @@ Public Class MainTests
     <Fact>
     Sub FavoritesButtonShowsTheHomepageWindow()
         Ui.Run(Sub()
-                   MyProject.Forms.homepagecreator = Nothing
-                   ShowMain().btnfavs.PerformClick()
-                   Assert.True(MyProject.Forms.homepagecreator.Visible)
+                   Assert.True(OpenHomepage().Visible)
                End Sub)
     End Sub
 
@@ -111,18 +124,13 @@ Public Class MainTests
         Ui.Run(Sub()
                    NewProfile()
                    Dim opened As Integer, left As Integer
-                   Dim timer As New Windows.Forms.Timer With {.Interval = 200}
-                   AddHandler timer.Tick, Sub()
-                                              timer.Stop()
-                                              MyProject.Forms.main.btnfavs.PerformClick()
-                                              opened = Application.OpenForms.Count
-                                              MyProject.Forms.main.btnclose.PerformClick()
-                                              left = Application.OpenForms.Count
-                                              MyProject.Forms.main.Close()
-                                          End Sub
-                   timer.Start()
-                   Dim app As New MyApplication
-                   app.Run(New String() {})
+                   RunProgram(New MyApplication, Sub()
+                                                     MyProject.Forms.main.btnfavs.PerformClick()
+                                                     opened = Application.OpenForms.Count
+                                                     MyProject.Forms.main.btnclose.PerformClick()
+                                                     left = Application.OpenForms.Count
+                                                     MyProject.Forms.main.Close()
+                                                 End Sub)
                    Assert.Equal(2, opened)
                    Assert.Equal(0, left)
                End Sub)

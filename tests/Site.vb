@@ -13,9 +13,10 @@ Friend Class Site
         probe.Start()
         Address = "http://127.0.0.1:" & CType(probe.LocalEndpoint, IPEndPoint).Port
         probe.Stop()
-        Dim icon As New IO.MemoryStream
-        Using picture As New Bitmap(16, 16)
-            picture.Save(icon, Imaging.ImageFormat.Png)
+        Dim icon As Byte()
+        Using picture As New Bitmap(16, 16), png As New MemoryStream
+            picture.Save(png, Imaging.ImageFormat.Png)
+            icon = png.ToArray()
         End Using
         listener.Prefixes.Add(Address & "/")
         listener.Start()
@@ -25,7 +26,7 @@ Friend Class Site
                                             Dim context = listener.GetContext()
                                             If withIcon AndAlso context.Request.Url.AbsolutePath = "/favicon.ico" Then
                                                 context.Response.ContentType = "image/png"
-                                                context.Response.OutputStream.Write(icon.ToArray(), 0, CInt(icon.Length))
+                                                context.Response.OutputStream.Write(icon, 0, icon.Length)
                                             Else
                                                 context.Response.StatusCode = 404
                                             End If
