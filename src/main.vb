@@ -9,7 +9,6 @@ Public Class main
     End Sub
 
     Private Sub btnapply_Click(sender As Object, e As EventArgs) Handles btnapply.Click
-        setthevalue()
         ' Val reads the number the text holds, so an empty or non-numeric entry counts as 0.
         If Val(txtmax.Text) < 2 Then
             MsgBox("Must choose a value larger than 1 for Max Downloads")
@@ -23,6 +22,9 @@ Public Class main
             txttabs.Text = "2"
             MsgBox("You must select at least 1 row for the New Tab Page")
         End If
+        ' Saved after the checks, so a reset row count is what gets written; a Max Downloads
+        ' value below 2 saves nothing.
+        If Val(txtmax.Text) >= 2 Then setthevalue()
     End Sub
 
     Private Sub btnclose_Click(sender As Object, e As EventArgs) Handles btnclose.Click

@@ -97,11 +97,11 @@ Public Class MainTests
     End Sub
 
     <Theory>
-    <InlineData("1", "3", "3", "Must choose a value larger than 1 for Max Downloads")>
-    <InlineData("4", "9", "2", "No More than 5 rows are allowed on the New Tab Page")>
-    <InlineData("4", "0", "2", "You must select at least 1 row for the New Tab Page")>
-    <InlineData("", "rows", "2", "Must choose a value larger than 1 for Max Downloads|You must select at least 1 row for the New Tab Page")>
-    Sub ApplyChecksTheTwoBoxes(max As String, rows As String, rowsAfter As String, expected As String)
+    <InlineData("1", "3", "3", Nothing, "Must choose a value larger than 1 for Max Downloads")>
+    <InlineData("4", "9", "2", 2, "No More than 5 rows are allowed on the New Tab Page")>
+    <InlineData("4", "0", "2", 2, "You must select at least 1 row for the New Tab Page")>
+    <InlineData("", "rows", "2", Nothing, "Must choose a value larger than 1 for Max Downloads|You must select at least 1 row for the New Tab Page")>
+    Sub ApplyChecksTheTwoBoxesBeforeSaving(max As String, rows As String, rowsAfter As String, rowsSaved As Object, expected As String)
         Ui.Run(Sub()
                    NewProfile()
                    Dim form = ShowMain()
@@ -109,6 +109,7 @@ Public Class MainTests
                    form.txttabs.Text = rows
                    Assert.Equal(expected.Split("|"c), Messages(Sub() form.btnapply.PerformClick()))
                    Assert.Equal(rowsAfter, form.txttabs.Text)
+                   Assert.Equal(rowsSaved, Registry.GetValue(IE & "\TabbedBrowsing\NewTabPage", "NumRows", Nothing))
                End Sub)
     End Sub
 
