@@ -21,16 +21,16 @@ Module menuchecks
         Dim currentfullscreen As String
         Dim currentNo3DBorder As String
         Dim currentsmall_icons As String
-        ' The ?. operator yields Nothing when the key is absent, so one Nothing check covers both
-        ' a missing key and a missing value.
-        policyvalue = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Main", True)?.GetValue("AlwaysShowMenus")
-        itbar7value = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Internet Explorer\Toolbar\WebBrowser", True)?.GetValue("ITBar7Position")
-        PrivacIEvalue = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Internet Explorer\Safety\PrivacIE", True)?.GetValue("FilteringMode")
-        fullscreenvalue = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Internet Explorer\Main", True)?.GetValue("Fullscreen")
-        No3DBorderexists = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Internet Explorer", True)?.GetValue("No3DBorder")
-        small_icons = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Internet Explorer\CommandBar", True)?.GetValue("SmallIcons")
-        maxexists = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Internet Settings", True)?.GetValue("MaxConnectionsPerServer")
-        tabsexists = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Internet Explorer\TabbedBrowsing\NewTabPage", True)?.GetValue("NumRows")
+        ' GetValue opens each key read-only and closes it again. It yields Nothing when the key or
+        ' the value is absent, so one Nothing check covers both.
+        policyvalue = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Policies\Microsoft\Internet Explorer\Main", "AlwaysShowMenus", Nothing)
+        itbar7value = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Internet Explorer\Toolbar\WebBrowser", "ITBar7Position", Nothing)
+        PrivacIEvalue = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Internet Explorer\Safety\PrivacIE", "FilteringMode", Nothing)
+        fullscreenvalue = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Internet Explorer\Main", "Fullscreen", Nothing)
+        No3DBorderexists = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Internet Explorer", "No3DBorder", Nothing)
+        small_icons = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Internet Explorer\CommandBar", "SmallIcons", Nothing)
+        maxexists = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Internet Settings", "MaxConnectionsPerServer", Nothing)
+        tabsexists = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Internet Explorer\TabbedBrowsing\NewTabPage", "NumRows", Nothing)
 
         ' The value is known to exist here, so the "" default in GetValue is not reached.
         If maxexists Is Nothing Then
