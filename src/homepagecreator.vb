@@ -233,7 +233,12 @@ Public Class homepagecreator
                     Dim theimage As Image
                     ' Decoding the body is what decides success: only a response that loads as an
                     ' image gets the remote address written into the page.
-                    theimage = Image.FromStream(s)
+                    ' Closing the response also closes its stream and frees the connection for the
+                    ' next icon, whether or not the body decodes.
+                    Using response
+                        theimage = Image.FromStream(s)
+                    End Using
+                    theimage.Dispose()
                     ' RequestUri is the address as requested, not any redirect target. The browser
                     ' fetches the icon from the site again each time the page is shown. The src
                     ' value is unquoted; AbsoluteUri escapes spaces, so the attribute still ends
@@ -262,7 +267,10 @@ Public Class homepagecreator
                     Dim s As System.IO.Stream
                     s = response.GetResponseStream()
                     Dim theimage As Image
-                    theimage = Image.FromStream(s)
+                    Using response
+                        theimage = Image.FromStream(s)
+                    End Using
+                    theimage.Dispose()
                     sw.WriteLine("<img src=" & request.RequestUri.AbsoluteUri & " style=""position: relative; left: 1; top: 1;""/></div>")
                 Catch ex As Exception
                     sw.WriteLine("<img src=""iconunderlay.png"" style=""position: relative; left: 1; top: 1;""/></div>")
@@ -285,7 +293,10 @@ Public Class homepagecreator
                     Dim s As System.IO.Stream
                     s = response.GetResponseStream()
                     Dim theimage As Image
-                    theimage = Image.FromStream(s)
+                    Using response
+                        theimage = Image.FromStream(s)
+                    End Using
+                    theimage.Dispose()
                     sw.WriteLine("<img src=" & request.RequestUri.AbsoluteUri & " style=""position: relative; left: 1; top: 1;""/></div>")
                 Catch ex As Exception
                     sw.WriteLine("<img src=""iconunderlay.png"" style=""position: relative; left: 1; top: 1;""/></div>")
@@ -308,7 +319,10 @@ Public Class homepagecreator
                     Dim s As System.IO.Stream
                     s = response.GetResponseStream()
                     Dim theimage As Image
-                    theimage = Image.FromStream(s)
+                    Using response
+                        theimage = Image.FromStream(s)
+                    End Using
+                    theimage.Dispose()
                     sw.WriteLine("<img src=" & request.RequestUri.AbsoluteUri & " style=""position: relative; left: 1; top: 1;""/></div>")
                 Catch ex As Exception
                     sw.WriteLine("<img src=""iconunderlay.png"" style=""position: relative; left: 1; top: 1;""/></div>")
@@ -331,7 +345,10 @@ Public Class homepagecreator
                     Dim s As System.IO.Stream
                     s = response.GetResponseStream()
                     Dim theimage As Image
-                    theimage = Image.FromStream(s)
+                    Using response
+                        theimage = Image.FromStream(s)
+                    End Using
+                    theimage.Dispose()
                     sw.WriteLine("<img src=" & request.RequestUri.AbsoluteUri & " style=""position: relative; left: 1; top: 1;""/></div>")
                 Catch ex As Exception
                     sw.WriteLine("<img src=""iconunderlay.png"" style=""position: relative; left: 1; top: 1;""/></div>")
@@ -354,7 +371,10 @@ Public Class homepagecreator
                     Dim s As System.IO.Stream
                     s = response.GetResponseStream()
                     Dim theimage As Image
-                    theimage = Image.FromStream(s)
+                    Using response
+                        theimage = Image.FromStream(s)
+                    End Using
+                    theimage.Dispose()
                     sw.WriteLine("<img src=" & request.RequestUri.AbsoluteUri & " style=""position: relative; left: 1; top: 1;""/></div>")
                 Catch ex As Exception
                     sw.WriteLine("<img src=""iconunderlay.png"" style=""position: relative; left: 1; top: 1;""/></div>")
@@ -378,7 +398,10 @@ Public Class homepagecreator
                     Dim s As System.IO.Stream
                     s = response.GetResponseStream()
                     Dim theimage As Image
-                    theimage = Image.FromStream(s)
+                    Using response
+                        theimage = Image.FromStream(s)
+                    End Using
+                    theimage.Dispose()
                     sw.WriteLine("<img src=" & request.RequestUri.AbsoluteUri & " style=""position: relative; left: 1; top: 1;""/></div>")
                 Catch ex As Exception
                     sw.WriteLine("<img src=""iconunderlay.png"" style=""position: relative; left: 1; top: 1;""/></div>")
@@ -400,7 +423,10 @@ Public Class homepagecreator
                     Dim s As System.IO.Stream
                     s = response.GetResponseStream()
                     Dim theimage As Image
-                    theimage = Image.FromStream(s)
+                    Using response
+                        theimage = Image.FromStream(s)
+                    End Using
+                    theimage.Dispose()
                     sw.WriteLine("<img src=" & request.RequestUri.AbsoluteUri & " style=""position: relative; left: 1; top: 1;""/></div>")
                 Catch ex As Exception
                     sw.WriteLine("<img src=""iconunderlay.png"" style=""position: relative; left: 1; top: 1;""/></div>")
@@ -422,7 +448,10 @@ Public Class homepagecreator
                     Dim s As System.IO.Stream
                     s = response.GetResponseStream()
                     Dim theimage As Image
-                    theimage = Image.FromStream(s)
+                    Using response
+                        theimage = Image.FromStream(s)
+                    End Using
+                    theimage.Dispose()
                     sw.WriteLine("<img src=" & request.RequestUri.AbsoluteUri & " style=""position: relative; left: 1; top: 1;""/></div>")
                 Catch ex As Exception
                     sw.WriteLine("<img src=""iconunderlay.png"" style=""position: relative; left: 1; top: 1;""/></div>")
@@ -444,7 +473,10 @@ Public Class homepagecreator
                     Dim s As System.IO.Stream
                     s = response.GetResponseStream()
                     Dim theimage As Image
-                    theimage = Image.FromStream(s)
+                    Using response
+                        theimage = Image.FromStream(s)
+                    End Using
+                    theimage.Dispose()
                     sw.WriteLine("<img src=" & request.RequestUri.AbsoluteUri & " style=""position: relative; left: 1; top: 1;""/></div>")
                 Catch ex As Exception
                     sw.WriteLine("<img src=""iconunderlay.png"" style=""position: relative; left: 1; top: 1;""/></div>")
@@ -466,7 +498,10 @@ Public Class homepagecreator
                     Dim s As System.IO.Stream
                     s = response.GetResponseStream()
                     Dim theimage As Image
-                    theimage = Image.FromStream(s)
+                    Using response
+                        theimage = Image.FromStream(s)
+                    End Using
+                    theimage.Dispose()
                     sw.WriteLine("<img src=" & request.RequestUri.AbsoluteUri & " style=""position: relative; left: 1; top: 1;""/></div>")
                 Catch ex As Exception
                     sw.WriteLine("<img src=""iconunderlay.png"" style=""position: relative; left: 1; top: 1;""/></div>")
@@ -488,7 +523,10 @@ Public Class homepagecreator
                     Dim s As System.IO.Stream
                     s = response.GetResponseStream()
                     Dim theimage As Image
-                    theimage = Image.FromStream(s)
+                    Using response
+                        theimage = Image.FromStream(s)
+                    End Using
+                    theimage.Dispose()
                     sw.WriteLine("<img src=" & request.RequestUri.AbsoluteUri & " style=""position: relative; left: 1; top: 1;""/></div>")
                 Catch ex As Exception
                     sw.WriteLine("<img src=""iconunderlay.png"" style=""position: relative; left: 1; top: 1;""/></div>")

@@ -26,6 +26,7 @@ Friend Class Site
                                             Dim context = listener.GetContext()
                                             If withIcon AndAlso context.Request.Url.AbsolutePath = "/favicon.ico" Then
                                                 context.Response.ContentType = "image/png"
+                                                context.Response.ContentLength64 = icon.Length
                                                 context.Response.OutputStream.Write(icon, 0, icon.Length)
                                             Else
                                                 context.Response.StatusCode = 404

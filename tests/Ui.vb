@@ -20,7 +20,7 @@ Module Ui
         Return t
     End Function
 
-    ''' <summary>Runs the action on the window thread and passes on what it throws.</summary>
+    ''' <summary>Runs the action on the window thread and passes on what it throws, or that it hangs.</summary>
     Sub Run(action As Action)
         Dim failure As Exception = Nothing
         Using done As New ManualResetEventSlim
@@ -32,7 +32,7 @@ Module Ui
                          End Try
                          done.Set()
                      End Sub)
-            done.Wait()
+            If Not done.Wait(TimeSpan.FromMinutes(1)) Then Throw New TimeoutException("The window thread is stuck")
         End Using
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
