@@ -61,110 +61,110 @@ Public Class homepagecreator
     Sub checkurl()
         Try
             If txt1.Enabled = True Then
-                If txt1.Text.Contains("http://") = False Then
+                If txt1.Text.StartsWith("http://") = False Then
                     ' An enabled URL box left empty also ends up here. The message names the slot
                     ' by its display name.
                     MsgBox("Make sure " & txt1b.Text & " address begins with http://")
-                ElseIf txt1.Text.Contains("http://") Then
+                ElseIf txt1.Text.StartsWith("http://") Then
                     buttonmaker()
 
                 End If
             End If
 
             If txt2.Enabled = True Then
-                If txt2.Text.Contains("http://") = False Then
+                If txt2.Text.StartsWith("http://") = False Then
                     MsgBox("Make sure " & txt2b.Text & " address begins with http://")
-                ElseIf txt2.Text.Contains("http://") Then
+                ElseIf txt2.Text.StartsWith("http://") Then
                     buttonmaker()
 
                 End If
             End If
 
             If txt3.Enabled = True Then
-                If txt3.Text.Contains("http://") = False Then
+                If txt3.Text.StartsWith("http://") = False Then
                     MsgBox("Make sure " & txt3b.Text & " address begins with http://")
-                ElseIf txt3.Text.Contains("http://") Then
+                ElseIf txt3.Text.StartsWith("http://") Then
                     buttonmaker()
 
                 End If
             End If
 
             If txt4.Enabled = True Then
-                If txt4.Text.Contains("http://") = False Then
+                If txt4.Text.StartsWith("http://") = False Then
                     MsgBox("Make sure " & txt4b.Text & " address begins with http://")
-                ElseIf txt4.Text.Contains("http://") Then
+                ElseIf txt4.Text.StartsWith("http://") Then
                     buttonmaker()
 
                 End If
             End If
 
             If txt5.Enabled = True Then
-                If txt5.Text.Contains("http://") = False Then
+                If txt5.Text.StartsWith("http://") = False Then
                     MsgBox("Make sure " & txt5b.Text & " address begins with http://")
-                ElseIf txt5.Text.Contains("http://") Then
+                ElseIf txt5.Text.StartsWith("http://") Then
                     buttonmaker()
 
                 End If
             End If
 
             If txt6.Enabled = True Then
-                If txt6.Text.Contains("http://") = False Then
+                If txt6.Text.StartsWith("http://") = False Then
                     MsgBox("Make sure " & txt6b.Text & " address begins with http://")
-                ElseIf txt6.Text.Contains("http://") Then
+                ElseIf txt6.Text.StartsWith("http://") Then
                     buttonmaker()
 
                 End If
             End If
 
             If txt7.Enabled = True Then
-                If txt7.Text.Contains("http://") = False Then
+                If txt7.Text.StartsWith("http://") = False Then
                     MsgBox("Make sure " & txt7b.Text & " address begins with http://")
-                ElseIf txt7.Text.Contains("http://") Then
+                ElseIf txt7.Text.StartsWith("http://") Then
                     buttonmaker()
 
                 End If
             End If
 
             If txt8.Enabled = True Then
-                If txt8.Text.Contains("http://") = False Then
+                If txt8.Text.StartsWith("http://") = False Then
                     MsgBox("Make sure " & txt8b.Text & " address begins with http://")
-                ElseIf txt8.Text.Contains("http://") Then
+                ElseIf txt8.Text.StartsWith("http://") Then
                     buttonmaker()
 
                 End If
             End If
 
             If txt9.Enabled = True Then
-                If txt9.Text.Contains("http://") = False Then
+                If txt9.Text.StartsWith("http://") = False Then
                     MsgBox("Make sure " & txt9b.Text & " address begins with http://")
-                ElseIf txt9.Text.Contains("http://") Then
+                ElseIf txt9.Text.StartsWith("http://") Then
                     buttonmaker()
 
                 End If
             End If
 
             If txt10.Enabled = True Then
-                If txt10.Text.Contains("http://") = False Then
+                If txt10.Text.StartsWith("http://") = False Then
                     MsgBox("Make sure " & txt10b.Text & " address begins with http://")
-                ElseIf txt10.Text.Contains("http://") Then
+                ElseIf txt10.Text.StartsWith("http://") Then
                     buttonmaker()
 
                 End If
             End If
 
             If txt11.Enabled = True Then
-                If txt11.Text.Contains("http://") = False Then
+                If txt11.Text.StartsWith("http://") = False Then
                     MsgBox("Make sure " & txt11b.Text & " address begins with http://")
-                ElseIf txt11.Text.Contains("http://") Then
+                ElseIf txt11.Text.StartsWith("http://") Then
                     buttonmaker()
 
                 End If
             End If
 
             If txt12.Enabled = True Then
-                If txt12.Text.Contains("http://") = False Then
+                If txt12.Text.StartsWith("http://") = False Then
                     MsgBox("Make sure " & txt12b.Text & " address begins with http://")
-                ElseIf txt12.Text.Contains("http://") Then
+                ElseIf txt12.Text.StartsWith("http://") Then
                     buttonmaker()
 
                 End If
