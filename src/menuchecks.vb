@@ -10,7 +10,7 @@ Module menuchecks
         Dim PrivacIEvalue As Object
         Dim fullscreenvalue As Object
         Dim No3DBorderexists As Object
-        Dim small_icons As Object
+        Dim smalliconsvalue As Object
         Dim maxexists As Object
         Dim tabsexists As Object
         Dim currentmax As String
@@ -20,7 +20,7 @@ Module menuchecks
         Dim currentPrivacIE As String
         Dim currentfullscreen As String
         Dim currentNo3DBorder As String
-        Dim currentsmall_icons As String
+        Dim currentsmallicons As String
         ' GetValue opens each key read-only and closes it again. It yields Nothing when the key or
         ' the value is absent, so one Nothing check covers both.
         policyvalue = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Policies\Microsoft\Internet Explorer\Main", "AlwaysShowMenus", Nothing)
@@ -28,7 +28,7 @@ Module menuchecks
         PrivacIEvalue = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Internet Explorer\Safety\PrivacIE", "FilteringMode", Nothing)
         fullscreenvalue = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Internet Explorer\Main", "Fullscreen", Nothing)
         No3DBorderexists = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Internet Explorer", "No3DBorder", Nothing)
-        small_icons = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Internet Explorer\CommandBar", "SmallIcons", Nothing)
+        smalliconsvalue = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Internet Explorer\CommandBar", "SmallIcons", Nothing)
         maxexists = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Internet Settings", "MaxConnectionsPerServer", Nothing)
         tabsexists = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Internet Explorer\TabbedBrowsing\NewTabPage", "NumRows", Nothing)
 
@@ -102,15 +102,15 @@ Module menuchecks
         End If
 
         'check smalliconsvalue 
-        If small_icons Is Nothing Then
+        If smalliconsvalue Is Nothing Then
             main.chk7.Checked = False
         Else
             ' Read under the name setthevalue writes, as value names can keep their case.
-            currentsmall_icons = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Internet Explorer\CommandBar", "SmallIcons", "")
-            If currentsmall_icons = "1" Then
+            currentsmallicons = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Internet Explorer\CommandBar", "SmallIcons", "")
+            If currentsmallicons = "1" Then
                 'enable checkbox
                 main.chk7.Checked = True
-            ElseIf currentsmall_icons = "0" Then
+            ElseIf currentsmallicons = "0" Then
                 'disable checkbox
                 main.chk7.Checked = False
             End If
