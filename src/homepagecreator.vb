@@ -13,7 +13,7 @@ Public Class homepagecreator
     ''' enable/disable handlers run as the boxes empty. After this, txt1b is the only slot box left
     ''' enabled.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnclear.Click
+    Private Sub btnclear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnclear.Click
 
         txt1.Text = ""
         txt1b.Text = ""
